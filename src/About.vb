@@ -1,0 +1,6 @@
+Partial Public Class About
+    Inherits Form
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+End Class
