@@ -90,7 +90,7 @@ Partial Public Class frmMain
         ' The archive is named after the last segment of the destination path and is written
         ' inside that folder. For example, "C:\Data\Photos" produces
         ' "C:\Data\Photos\Photos.zip".
-        Dim tempStore As String() = tempPath.Split("\".ToCharArray())
+        Dim tempStore As String() = tempPath.Split("\/".ToCharArray())
         Dim tempName As String = tempStore(tempStore.Length - 1).ToString()
 
         Dim archive As New FileInfo(txtSaveTo.Text & "\" & tempName & ".zip")
@@ -99,6 +99,7 @@ Partial Public Class frmMain
                 Dim sb As New StringBuilder()
                 sb.Append("Файл " & tempName & " уже существует. ")
                 sb.Append("Вы должны переименовать файл в поле сохранения.")
+                lblUpdate.Visible = False
                 MessageBox.Show(sb.ToString(), "Существующее имя файла")
                 ' The destination is cleared so the user has to pick a different folder before
                 ' retrying.
@@ -135,6 +136,7 @@ Partial Public Class frmMain
                         ' If any copy fails, the staging folder and everything in it is
                         ' removed, and no archive is created.
                         System.IO.Directory.Delete(tempFolder, True)
+                        lblUpdate.Visible = False
                         MessageBox.Show("Не могу скопировать файлы во временную папку.", "Ошибка")
                         Return
                     End Try
@@ -195,6 +197,7 @@ Partial Public Class frmMain
                 System.IO.Directory.Delete(tempFolder, True)
 
             Catch ex As Exception
+                lblUpdate.Visible = False
                 MessageBox.Show(ex.Message.ToString(), "Ошибка при архивации")
             End Try
         End If

@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Drives the program's forms as a user would: shows them, finds their controls by name and
 ' answers the dialogs that a click opens.
 Public Module FormDriver
@@ -13,6 +15,15 @@ Public Module FormDriver
 
     Public Function Ctl(Of T As Control)(f As Form, name As String) As T
         Return CType(f.Controls.Find(name, True)(0), T)
+    End Function
+
+    ' The private component behind a WithEvents field, such as a dialog.
+    Public Function Component(f As Form, name As String) As Object
+        Return f.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+    End Function
+
+    Public Function NewFolder(name As String) As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "CompressFoldersVB.Tests", Guid.NewGuid().ToString("N"), name)).FullName
     End Function
 
     Public Sub Press(dialog As Form, buttonText As String)
@@ -43,7 +54,7 @@ Public Module FormDriver
             End Sub
         timer.Start()
         button.PerformClick()
-        timer.Stop()
+        timer.Dispose()
         If failure IsNot Nothing Then Throw failure
         Return captions
     End Function
