@@ -6,10 +6,16 @@ Public Class MainFormJobsTests
         Click(Ctl(Of Button)(f, "btnAddFile"))
     End Sub
 
+    ' A file to list, alone in a new folder.
+    Private Shared Function NewFile(folder As String, name As String, content As String) As String
+        Dim file = Path.Combine(NewFolder(folder), name)
+        IO.File.WriteAllText(file, content)
+        Return file
+    End Function
+
     <Fact>
     Public Sub BrowsePutsTheFileChosenInTheDialogInTheBox()
-        Dim file = Path.Combine(NewFolder("in"), "a.txt")
-        IO.File.WriteAllText(file, "a")
+        Dim file = NewFile("in", "a.txt", "a")
         Using f = NewMain()
             Dim captions = Click(Ctl(Of Button)(f, "btnBrowse"),
                 Sub(dialog)
@@ -63,10 +69,8 @@ Public Class MainFormJobsTests
 
     <Fact>
     Public Sub ArchivePacksTheListedFilesIntoTheFolderNamedArchive()
-        Dim first = Path.Combine(NewFolder("one"), "a.txt")
-        Dim second = Path.Combine(NewFolder("two"), "b.txt")
-        IO.File.WriteAllText(first, "first")
-        IO.File.WriteAllText(second, "second")
+        Dim first = NewFile("one", "a.txt", "first")
+        Dim second = NewFile("two", "b.txt", "second")
         Dim folder = NewFolder("out")
         Using f = NewMain()
             AddFile(f, first)
@@ -89,8 +93,7 @@ Public Class MainFormJobsTests
 
     <Fact>
     Public Sub ArchiveRefusesWithoutFilesWithoutAFolderAndOverAnExistingArchive()
-        Dim file = Path.Combine(NewFolder("in"), "a.txt")
-        IO.File.WriteAllText(file, "a")
+        Dim file = NewFile("in", "a.txt", "a")
         Dim folder = NewFolder("out")
         IO.File.WriteAllText(Path.Combine(folder, "out.zip"), "")
         Using f = NewMain()
@@ -108,8 +111,7 @@ Public Class MainFormJobsTests
 
     <Fact>
     Public Sub ArchiveReportsAFailedCopyOrZipAndHidesTheBusyLabel()
-        Dim file = Path.Combine(NewFolder("in"), "a.txt")
-        IO.File.WriteAllText(file, "a")
+        Dim file = NewFile("in", "a.txt", "a")
         Dim copyFails = NewFolder("out")
         ' Mono copies a file given a folder's path into that folder, so the folder in the way
         ' holds another of the same name.
@@ -130,8 +132,7 @@ Public Class MainFormJobsTests
 
     <Fact>
     Public Sub LevelZeroStoresTheContentAndLevelNineCompressesIt()
-        Dim file = Path.Combine(NewFolder("in"), "a.txt")
-        IO.File.WriteAllText(file, New String("a"c, 10000))
+        Dim file = NewFile("in", "a.txt", New String("a"c, 10000))
         For Each level In {0, 9}
             Dim folder = NewFolder("out")
             Using f = NewMain()
