@@ -150,7 +150,7 @@ Partial Public Class frmMain
 
                 Dim filesToZip As String() = System.IO.Directory.GetFiles(tempFolder)
 
-                Dim outputStream As New ZipOutputStream(File.Create(txtSaveTo.Text & "\" & tempName & ".zip"))
+                Using outputStream As New ZipOutputStream(File.Create(txtSaveTo.Text & "\" & tempName & ".zip"))
 
                 ' The selected index is used directly as the level. This relies on the combo
                 ' items being added in order 0 to 9.
@@ -167,7 +167,7 @@ Partial Public Class frmMain
 
                     outputStream.PutNextEntry(entry)
 
-                    Dim fs As FileStream = System.IO.File.OpenRead(file)
+                    Using fs As FileStream = System.IO.File.OpenRead(file)
 
                     ' Starting at 1 forces the first read. The loop ends after Read returns 0.
                     Dim sourceBytes As Integer = 1
@@ -177,12 +177,12 @@ Partial Public Class frmMain
                         outputStream.Write(buffer, 0, sourceBytes)
                     Loop
 
-                    fs.Close()
+                    End Using
                 Next
                 ' Finish writes the archive's central directory before the underlying file is
                 ' closed.
                 outputStream.Finish()
-                outputStream.Close()
+                End Using
 
                 lblUpdate.Visible = False
 
@@ -209,7 +209,7 @@ Partial Public Class frmMain
         Dim tempStore As String() = tempPath.Split("\".ToCharArray())
         Dim tempName As String = tempStore(tempStore.Length - 1).ToString()
 
-        Dim comResultStream As New ZipOutputStream(File.Create(txtSaveTo.Text & "\" & tempName & ".zip"))
+        Dim comResultStream As New ZipOutputStream(New MemoryStream())
 
         ' Keep this order, because btnSave_Click turns the item position into the compression
         ' level.
@@ -246,6 +246,7 @@ Partial Public Class frmMain
             Case 10
                 comResultStream.SetLevel(9)
         End Select
+        comResultStream.Close()
     End Sub
 
     Public Sub Button1Click(ByVal sender As Object, ByVal e As EventArgs)

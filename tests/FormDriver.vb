@@ -3,11 +3,7 @@
 ' Drives the program's forms as a user would: shows them, finds their controls by name and
 ' answers the dialogs that a click opens.
 Public Module FormDriver
-    ' frmMain's Load leaves a file open on "\.zip" until the collector closes it, so the
-    ' previous window's file is collected before the next window loads.
     Public Function NewMain() As CompressFolders_VB.frmMain
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
         Dim f As New CompressFolders_VB.frmMain()
         f.Show()
         Return f

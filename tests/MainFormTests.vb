@@ -1,10 +1,12 @@
 Public Class MainFormTests
     <Fact>
-    Public Sub LoadListsTheTenLevelsInOrder()
+    Public Sub LoadListsTheTenLevelsInOrderAndMakesNoArchive()
         Using f = NewMain()
             Dim levels = Ctl(Of ComboBox)(f, "comboBox1").Items.Cast(Of String)().ToArray()
             Assert.Equal({"0 - Без сжатия", "1 - Очень слабое", "2 - Слабое", "3 - Умеренное", "4 - Среднее",
                           "5 - Нормальное", "6 - Хорошее", "7 - Очень хорошее", "8 - Отличное", "9 - Максимальное"}, levels)
+            ' The destination box is still empty, so no archive may be made at the root.
+            Assert.False(IO.File.Exists("\.zip"))
         End Using
     End Sub
 
