@@ -21,8 +21,8 @@ Partial Class frmMain
             MyBase.Dispose(disposing)
         End Try
     End Sub
-    Private button1 As Windows.Forms.Button
-    Private label1 As Windows.Forms.Label
+    Private btnAbout As Windows.Forms.Button
+    Private lblLevel As Windows.Forms.Label
 
     ''' <summary>
     ''' This method is required for Windows Forms designer support.
@@ -44,15 +44,15 @@ Partial Class frmMain
         Me.txtAddFile = New System.Windows.Forms.TextBox()
         Me.lblAddFile = New System.Windows.Forms.Label()
         Me.openFileDialog1 = New System.Windows.Forms.OpenFileDialog()
-        Me.groupBox1 = New System.Windows.Forms.GroupBox()
-        Me.groupBox2 = New System.Windows.Forms.GroupBox()
-        Me.groupBox3 = New System.Windows.Forms.GroupBox()
-        Me.comboBox1 = New System.Windows.Forms.ComboBox()
-        Me.label1 = New System.Windows.Forms.Label()
-        Me.button1 = New System.Windows.Forms.Button()
-        Me.groupBox1.SuspendLayout()
-        Me.groupBox2.SuspendLayout()
-        Me.groupBox3.SuspendLayout()
+        Me.grpAddFiles = New System.Windows.Forms.GroupBox()
+        Me.grpSaveArchive = New System.Windows.Forms.GroupBox()
+        Me.grpSettings = New System.Windows.Forms.GroupBox()
+        Me.cboLevel = New System.Windows.Forms.ComboBox()
+        Me.lblLevel = New System.Windows.Forms.Label()
+        Me.btnAbout = New System.Windows.Forms.Button()
+        Me.grpAddFiles.SuspendLayout()
+        Me.grpSaveArchive.SuspendLayout()
+        Me.grpSettings.SuspendLayout()
         Me.SuspendLayout()
         '
         'btnSave
@@ -154,92 +154,92 @@ Partial Class frmMain
         '
         Me.openFileDialog1.FileName = "openFileDialog1"
         '
-        'groupBox1
+        'grpAddFiles
         '
-        Me.groupBox1.Controls.Add(Me.lblAddFile)
-        Me.groupBox1.Controls.Add(Me.txtAddFile)
-        Me.groupBox1.Controls.Add(Me.btnRemoveFile)
-        Me.groupBox1.Controls.Add(Me.btnBrowse)
-        Me.groupBox1.Controls.Add(Me.btnAddFile)
-        Me.groupBox1.Location = New System.Drawing.Point(16, 12)
-        Me.groupBox1.Name = "groupBox1"
-        Me.groupBox1.Size = New System.Drawing.Size(347, 68)
-        Me.groupBox1.TabIndex = 8
-        Me.groupBox1.TabStop = False
-        Me.groupBox1.Text = "Добавление файлов в архив"
+        Me.grpAddFiles.Controls.Add(Me.lblAddFile)
+        Me.grpAddFiles.Controls.Add(Me.txtAddFile)
+        Me.grpAddFiles.Controls.Add(Me.btnRemoveFile)
+        Me.grpAddFiles.Controls.Add(Me.btnBrowse)
+        Me.grpAddFiles.Controls.Add(Me.btnAddFile)
+        Me.grpAddFiles.Location = New System.Drawing.Point(16, 12)
+        Me.grpAddFiles.Name = "grpAddFiles"
+        Me.grpAddFiles.Size = New System.Drawing.Size(347, 68)
+        Me.grpAddFiles.TabIndex = 8
+        Me.grpAddFiles.TabStop = False
+        Me.grpAddFiles.Text = "Добавление файлов в архив"
         '
-        'groupBox2
+        'grpSaveArchive
         '
-        Me.groupBox2.Controls.Add(Me.lblSaveTo)
-        Me.groupBox2.Controls.Add(Me.txtSaveTo)
-        Me.groupBox2.Controls.Add(Me.btnSaveBrowse)
-        Me.groupBox2.Controls.Add(Me.btnSave)
-        Me.groupBox2.Location = New System.Drawing.Point(384, 12)
-        Me.groupBox2.Name = "groupBox2"
-        Me.groupBox2.Size = New System.Drawing.Size(310, 68)
-        Me.groupBox2.TabIndex = 9
-        Me.groupBox2.TabStop = False
-        Me.groupBox2.Text = "Сохранение архива"
+        Me.grpSaveArchive.Controls.Add(Me.lblSaveTo)
+        Me.grpSaveArchive.Controls.Add(Me.txtSaveTo)
+        Me.grpSaveArchive.Controls.Add(Me.btnSaveBrowse)
+        Me.grpSaveArchive.Controls.Add(Me.btnSave)
+        Me.grpSaveArchive.Location = New System.Drawing.Point(384, 12)
+        Me.grpSaveArchive.Name = "grpSaveArchive"
+        Me.grpSaveArchive.Size = New System.Drawing.Size(310, 68)
+        Me.grpSaveArchive.TabIndex = 9
+        Me.grpSaveArchive.TabStop = False
+        Me.grpSaveArchive.Text = "Сохранение архива"
         '
-        'groupBox3
+        'grpSettings
         '
-        Me.groupBox3.Controls.Add(Me.comboBox1)
-        Me.groupBox3.Controls.Add(Me.label1)
-        Me.groupBox3.Location = New System.Drawing.Point(16, 239)
-        Me.groupBox3.Name = "groupBox3"
-        Me.groupBox3.Size = New System.Drawing.Size(242, 45)
-        Me.groupBox3.TabIndex = 10
-        Me.groupBox3.TabStop = False
-        Me.groupBox3.Text = "Настройки"
+        Me.grpSettings.Controls.Add(Me.cboLevel)
+        Me.grpSettings.Controls.Add(Me.lblLevel)
+        Me.grpSettings.Location = New System.Drawing.Point(16, 239)
+        Me.grpSettings.Name = "grpSettings"
+        Me.grpSettings.Size = New System.Drawing.Size(242, 45)
+        Me.grpSettings.TabIndex = 10
+        Me.grpSettings.TabStop = False
+        Me.grpSettings.Text = "Настройки"
         '
-        'comboBox1
+        'cboLevel
         '
-        Me.comboBox1.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.comboBox1.Location = New System.Drawing.Point(105, 13)
-        Me.comboBox1.MaxDropDownItems = 10
-        Me.comboBox1.Name = "comboBox1"
-        Me.comboBox1.Size = New System.Drawing.Size(131, 21)
-        Me.comboBox1.TabIndex = 1
-        Me.comboBox1.Text = "5 - Нормальное"
+        Me.cboLevel.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.cboLevel.Location = New System.Drawing.Point(105, 13)
+        Me.cboLevel.MaxDropDownItems = 10
+        Me.cboLevel.Name = "cboLevel"
+        Me.cboLevel.Size = New System.Drawing.Size(131, 21)
+        Me.cboLevel.TabIndex = 1
+        Me.cboLevel.Text = "5 - Нормальное"
         '
-        'label1
+        'lblLevel
         '
-        Me.label1.Location = New System.Drawing.Point(6, 16)
-        Me.label1.Name = "label1"
-        Me.label1.Size = New System.Drawing.Size(93, 15)
-        Me.label1.TabIndex = 0
-        Me.label1.Text = "Степень сжатия:" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.lblLevel.Location = New System.Drawing.Point(6, 16)
+        Me.lblLevel.Name = "lblLevel"
+        Me.lblLevel.Size = New System.Drawing.Size(93, 15)
+        Me.lblLevel.TabIndex = 0
+        Me.lblLevel.Text = "Степень сжатия:" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
         '
-        'button1
+        'btnAbout
         '
-        Me.button1.Location = New System.Drawing.Point(607, 252)
-        Me.button1.Name = "button1"
-        Me.button1.Size = New System.Drawing.Size(87, 23)
-        Me.button1.TabIndex = 11
-        Me.button1.Text = "О программе"
-        Me.button1.UseVisualStyleBackColor = True
-        AddHandler Me.button1.Click, AddressOf Me.Button1Click
+        Me.btnAbout.Location = New System.Drawing.Point(607, 252)
+        Me.btnAbout.Name = "btnAbout"
+        Me.btnAbout.Size = New System.Drawing.Size(87, 23)
+        Me.btnAbout.TabIndex = 11
+        Me.btnAbout.Text = "О программе"
+        Me.btnAbout.UseVisualStyleBackColor = True
+        AddHandler Me.btnAbout.Click, AddressOf Me.btnAbout_Click
         '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(709, 291)
-        Me.Controls.Add(Me.button1)
-        Me.Controls.Add(Me.groupBox3)
-        Me.Controls.Add(Me.groupBox2)
-        Me.Controls.Add(Me.groupBox1)
+        Me.Controls.Add(Me.btnAbout)
+        Me.Controls.Add(Me.grpSettings)
+        Me.Controls.Add(Me.grpSaveArchive)
+        Me.Controls.Add(Me.grpAddFiles)
         Me.Controls.Add(Me.lblUpdate)
         Me.Controls.Add(Me.lstFilePaths)
         Me.MaximizeBox = False
         Me.Name = "frmMain"
         Me.Text = "Simple Zipper by BrinoLor"
         AddHandler Me.Load, AddressOf Me.FrmMainLoad
-        Me.groupBox1.ResumeLayout(False)
-        Me.groupBox1.PerformLayout()
-        Me.groupBox2.ResumeLayout(False)
-        Me.groupBox2.PerformLayout()
-        Me.groupBox3.ResumeLayout(False)
+        Me.grpAddFiles.ResumeLayout(False)
+        Me.grpAddFiles.PerformLayout()
+        Me.grpSaveArchive.ResumeLayout(False)
+        Me.grpSaveArchive.PerformLayout()
+        Me.grpSettings.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -257,8 +257,8 @@ Partial Class frmMain
     Private WithEvents txtAddFile As System.Windows.Forms.TextBox
     Private WithEvents lblAddFile As System.Windows.Forms.Label
     Private WithEvents openFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Private comboBox1 As System.Windows.Forms.ComboBox
-    Private groupBox3 As Windows.Forms.GroupBox
-    Private groupBox2 As Windows.Forms.GroupBox
-    Private groupBox1 As Windows.Forms.GroupBox
+    Private cboLevel As System.Windows.Forms.ComboBox
+    Private grpSettings As Windows.Forms.GroupBox
+    Private grpSaveArchive As Windows.Forms.GroupBox
+    Private grpAddFiles As Windows.Forms.GroupBox
 End Class

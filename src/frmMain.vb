@@ -154,7 +154,7 @@ Partial Public Class frmMain
 
                 ' The selected index is used directly as the level. This relies on the combo
                 ' items being added in order 0 to 9.
-                outputStream.SetLevel(Me.comboBox1.SelectedIndex)
+                outputStream.SetLevel(Me.cboLevel.SelectedIndex)
 
                 Dim buffer As Byte() = New Byte(4096) {}
 
@@ -213,18 +213,18 @@ Partial Public Class frmMain
 
         ' Keep this order, because btnSave_Click turns the item position into the compression
         ' level.
-        comboBox1.Items.Add("0 - Без сжатия")
-        comboBox1.Items.Add("1 - Очень слабое")
-        comboBox1.Items.Add("2 - Слабое")
-        comboBox1.Items.Add("3 - Умеренное")
-        comboBox1.Items.Add("4 - Среднее")
-        comboBox1.Items.Add("5 - Нормальное")
-        comboBox1.Items.Add("6 - Хорошее")
-        comboBox1.Items.Add("7 - Очень хорошее")
-        comboBox1.Items.Add("8 - Отличное")
-        comboBox1.Items.Add("9 - Максимальное")
+        cboLevel.Items.Add("0 - Без сжатия")
+        cboLevel.Items.Add("1 - Очень слабое")
+        cboLevel.Items.Add("2 - Слабое")
+        cboLevel.Items.Add("3 - Умеренное")
+        cboLevel.Items.Add("4 - Среднее")
+        cboLevel.Items.Add("5 - Нормальное")
+        cboLevel.Items.Add("6 - Хорошее")
+        cboLevel.Items.Add("7 - Очень хорошее")
+        cboLevel.Items.Add("8 - Отличное")
+        cboLevel.Items.Add("9 - Максимальное")
 
-        Select Case comboBox1.SelectedIndex
+        Select Case cboLevel.SelectedIndex
             Case 1
                 comResultStream.SetLevel(0)
             Case 2
@@ -249,7 +249,7 @@ Partial Public Class frmMain
         comResultStream.Close()
     End Sub
 
-    Public Sub Button1Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub btnAbout_Click(ByVal sender As Object, ByVal e As EventArgs)
         About.Show()
     End Sub
 End Class

@@ -137,7 +137,7 @@ Public Class MainFormJobsTests
             Dim folder = NewFolder("out")
             Using f = NewMain()
                 AddFile(f, file)
-                Ctl(Of ComboBox)(f, "comboBox1").SelectedIndex = level
+                Ctl(Of ComboBox)(f, "cboLevel").SelectedIndex = level
                 Ctl(Of TextBox)(f, "txtSaveTo").Text = folder
                 Click(Ctl(Of Button)(f, "btnSave"))
             End Using
