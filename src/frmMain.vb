@@ -37,17 +37,17 @@ Partial Public Class frmMain
         ' Duplicates are detected by exact string match on the full path.
         For i = 0 To lstFilePaths.Items.Count - 1
 
-            If lstFilePaths.Items(i).ToString() = txtAddFile.Text.ToString() Then
+            If lstFilePaths.Items(i).ToString() = txtAddFile.Text Then
                 MessageBox.Show("Этот файл уже добавлен.", "Файл уже добавлен")
                 Return
             End If
         Next
 
         If txtAddFile.Text <> String.Empty Then
-            lstFilePaths.Items.Add(txtAddFile.Text.ToString())
+            lstFilePaths.Items.Add(txtAddFile.Text)
         End If
 
-        txtAddFile.[Text] = String.Empty
+        txtAddFile.Text = String.Empty
         txtAddFile.Focus()
     End Sub
     Private Sub btnRemoveFile_Click(sender As Object, e As EventArgs) Handles btnRemoveFile.Click
@@ -84,14 +84,14 @@ Partial Public Class frmMain
         lblUpdate.Visible = True
         lblUpdate.Refresh()
 
-        Dim fileSaveTo As String = txtSaveTo.[Text]
+        Dim fileSaveTo As String = txtSaveTo.Text
 
         Dim tempPath As String = fileSaveTo
         ' The archive is named after the last segment of the destination path and is written
         ' inside that folder. For example, "C:\Data\Photos" produces
         ' "C:\Data\Photos\Photos.zip".
         Dim tempStore As String() = tempPath.Split("\/".ToCharArray())
-        Dim tempName As String = tempStore(tempStore.Length - 1).ToString()
+        Dim tempName As String = tempStore(tempStore.Length - 1)
 
         Dim archive As New FileInfo(txtSaveTo.Text & "\" & tempName & ".zip")
         If archive.Exists Then
@@ -158,7 +158,7 @@ Partial Public Class frmMain
 
                 Dim buffer As Byte() = New Byte(4096) {}
 
-                For Each file As [String] In filesToZip
+                For Each file As String In filesToZip
                     Dim entry As New ZipEntry(Path.GetFileName(file))
 
                     ' Entries are stamped with the time of archiving, not the source file's
@@ -189,8 +189,8 @@ Partial Public Class frmMain
                 MessageBox.Show("Архив " & txtSaveTo.Text & " успешно создан.")
 
                 lstFilePaths.Items.Clear()
-                txtSaveTo.[Text] = String.Empty
-                txtAddFile.[Text] = String.Empty
+                txtSaveTo.Text = String.Empty
+                txtAddFile.Text = String.Empty
 
                 ' The staging folder is deleted only after a successful run. If an exception
                 ' is thrown, it is left in place.
@@ -198,7 +198,7 @@ Partial Public Class frmMain
 
             Catch ex As Exception
                 lblUpdate.Visible = False
-                MessageBox.Show(ex.Message.ToString(), "Ошибка при архивации")
+                MessageBox.Show(ex.Message, "Ошибка при архивации")
             End Try
         End If
     End Sub
