@@ -84,20 +84,17 @@ Partial Public Class frmMain
         lblUpdate.Visible = True
         lblUpdate.Refresh()
 
-        Dim fileSaveTo As String = txtSaveTo.Text
-
-        Dim tempPath As String = fileSaveTo
         ' The archive is named after the last segment of the destination path and is written
         ' inside that folder. For example, "C:\Data\Photos" produces
         ' "C:\Data\Photos\Photos.zip".
-        Dim tempStore As String() = tempPath.Split("\/".ToCharArray())
-        Dim tempName As String = tempStore(tempStore.Length - 1)
+        Dim pathSegments As String() = txtSaveTo.Text.Split("\/".ToCharArray())
+        Dim archiveName As String = pathSegments(pathSegments.Length - 1)
 
-        Dim archive As New FileInfo(txtSaveTo.Text & "\" & tempName & ".zip")
+        Dim archive As New FileInfo(txtSaveTo.Text & "\" & archiveName & ".zip")
         If archive.Exists Then
             Try
                 Dim sb As New StringBuilder()
-                sb.Append("Файл " & tempName & " уже существует. ")
+                sb.Append("Файл " & archiveName & " уже существует. ")
                 sb.Append("Вы должны переименовать файл в поле сохранения.")
                 lblUpdate.Visible = False
                 MessageBox.Show(sb.ToString(), "Существующее имя файла")
@@ -150,7 +147,7 @@ Partial Public Class frmMain
 
                 Dim filesToZip As String() = System.IO.Directory.GetFiles(tempFolder)
 
-                Using outputStream As New ZipOutputStream(File.Create(txtSaveTo.Text & "\" & tempName & ".zip"))
+                Using outputStream As New ZipOutputStream(File.Create(txtSaveTo.Text & "\" & archiveName & ".zip"))
 
                 ' The selected index is used directly as the level. This relies on the combo
                 ' items being added in order 0 to 9.
@@ -204,12 +201,7 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub FrmMainLoad(ByVal sender As Object, ByVal e As EventArgs)
-        Dim fileSaveTo As String = txtSaveTo.Text
-        Dim tempPath As String = fileSaveTo
-        Dim tempStore As String() = tempPath.Split("\".ToCharArray())
-        Dim tempName As String = tempStore(tempStore.Length - 1).ToString()
-
-        Dim comResultStream As New ZipOutputStream(New MemoryStream())
+        Dim levelStream As New ZipOutputStream(New MemoryStream())
 
         ' Keep this order, because btnSave_Click turns the item position into the compression
         ' level.
@@ -226,27 +218,27 @@ Partial Public Class frmMain
 
         Select Case cboLevel.SelectedIndex
             Case 1
-                comResultStream.SetLevel(0)
+                levelStream.SetLevel(0)
             Case 2
-                comResultStream.SetLevel(1)
+                levelStream.SetLevel(1)
             Case 3
-                comResultStream.SetLevel(2)
+                levelStream.SetLevel(2)
             Case 4
-                comResultStream.SetLevel(3)
+                levelStream.SetLevel(3)
             Case 5
-                comResultStream.SetLevel(4)
+                levelStream.SetLevel(4)
             Case 6
-                comResultStream.SetLevel(5)
+                levelStream.SetLevel(5)
             Case 7
-                comResultStream.SetLevel(6)
+                levelStream.SetLevel(6)
             Case 8
-                comResultStream.SetLevel(7)
+                levelStream.SetLevel(7)
             Case 9
-                comResultStream.SetLevel(8)
+                levelStream.SetLevel(8)
             Case 10
-                comResultStream.SetLevel(9)
+                levelStream.SetLevel(9)
         End Select
-        comResultStream.Close()
+        levelStream.Close()
     End Sub
 
     Public Sub btnAbout_Click(ByVal sender As Object, ByVal e As EventArgs)
